@@ -40,22 +40,22 @@ Partial Class frmAT
         Dim caption As System.Windows.Forms.Label
         For col As Integer = 0 To 2
             caption = New System.Windows.Forms.Label
-            caption.Location = New System.Drawing.Point(48 + 64 * col, 8)
-            caption.Size = New System.Drawing.Size(64, 16)
+            caption.Location = New System.Drawing.Point(56 + 60 * col, 4)
+            caption.Size = New System.Drawing.Size(60, 28)
             caption.Text = heads(col)
             Me.Controls.Add(caption)
         Next
         For row As Integer = 0 To 10
             caption = New System.Windows.Forms.Label
-            caption.Location = New System.Drawing.Point(0, 30 + 22 * row)
-            caption.Size = New System.Drawing.Size(44, 16)
+            caption.Location = New System.Drawing.Point(0, 38 + 22 * row)
+            caption.Size = New System.Drawing.Size(52, 16)
             caption.Text = (10 * row) & " yds"
             caption.TextAlign = System.Drawing.ContentAlignment.TopRight
             Me.Controls.Add(caption)
             For col As Integer = 0 To 2
                 table(row, col).Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular)
-                table(row, col).Location = New System.Drawing.Point(48 + 64 * col, 28 + 22 * row)
-                table(row, col).Size = New System.Drawing.Size(56, 20)
+                table(row, col).Location = New System.Drawing.Point(56 + 60 * col, 36 + 22 * row)
+                table(row, col).Size = New System.Drawing.Size(52, 20)
                 table(row, col).Text = ""
                 Me.Controls.Add(table(row, col))
             Next
@@ -63,7 +63,7 @@ Partial Class frmAT
         '
         'frmAT
         '
-        Me.ClientSize = New System.Drawing.Size(240, 280)
+        Me.ClientSize = New System.Drawing.Size(240, 288)
         Me.MinimizeBox = False
         Me.Text = "Arrow Trajectory"
 
