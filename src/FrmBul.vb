@@ -97,9 +97,9 @@ Public Class frmBul
 
             incr2 = g2 + 1
 
-            incr1 = g(incr2 - 1) - g(g2 - 1)
+            incr1 = g(incr2) - g(g2)
 
-            g1 = g(g2 - 1) + incr1 * g1
+            g1 = g(g2) + incr1 * g1
             newdist2 = dist2
             newdist3 = dist3
             oldV = newV
@@ -294,6 +294,7 @@ Public Class frmBul
         v2 = 0
         Time1 = 0
         d = 0
+        drift = 0
         i = 1
         body1 = ""
     End Function

@@ -34,6 +34,23 @@ Public Class BulletTests
         Assert.Equal(" 300| 2061|-15.26| 26.2| .38| 1415| 8.23", rows(7).Replace(vbTab, "|"))
     End Sub
 
+    <Fact>
+    Public Sub TheSightInRowComesToZero()
+        Bullet("600", "3000", "0.2", "300", "50").mnuCalcBullet.PerformClick()
+        Dim sightIn As String() = Table()(7).Split(vbTab)
+        Assert.Equal({" 300", " 0"}, {sightIn(0), sightIn(2)})
+    End Sub
+
+    <Fact>
+    Public Sub CalculateTwiceGivesTheSameTable()
+        Bullet("300", "2700", "0.4", "100", "50").mnuCalcBullet.PerformClick()
+        Dim first As String() = Table()
+        gfrmBul.mnuCalcBullet.PerformClick()
+        Dim second As String() = Table()
+        Assert.Equal(" 0", second(1).Split(vbTab)(6))
+        Assert.Equal(first, second)
+    End Sub
+
     <Theory>
     <InlineData("300", "0.001", "50", "The BC you entered is too small, please enter a BC greater than .005")>
     <InlineData("300", "0.4", "4", "Please enter an interval of at least 5 yards.")>
