@@ -32,7 +32,10 @@ Public Class frmAC
 
         On Error Resume Next
 
-        Dim g As System.Drawing.Graphics = Me.CreateGraphics
+        ' Drawn once into an image that the form keeps and paints itself, so the graph stays on
+        ' screen.
+        Me.BackgroundImage = New System.Drawing.Bitmap(Me.ClientSize.Width, Me.ClientSize.Height)
+        Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(Me.BackgroundImage)
         Dim x As Integer
         Dim MyPen As New System.Drawing.Pen(System.Drawing.Color.Blue)
         Dim HitPen As New System.Drawing.Pen(System.Drawing.Color.Red)
@@ -74,14 +77,13 @@ Public Class frmAC
                 ' Only the first column that drops below ground is drawn and reported.
                 If Not mbInterSect Then
                     mbInterSect = True
-                    ' At x = 180 the call below would read mpts(11), past the array's upper bound.
-                    If Int(x / 18) = 10 Then MsgBox("Arrow does not hit ground within 100 yrds") : Me.txtDistance.Text = "> 100 yrds" : Exit Sub
-                    ' Intersects this arrow segment with the ground line y = 126. x1 comes back in
-                    ' pixels.
-                    IntersectLines(x, mpts(CInt(Int(x / 18))) + (126 - mdEyeLevel), x + 18, mpts(CInt(Int(x / 18) + 1)) + (126 - mdEyeLevel), 0, 126, x + 18, 126, x1, y1)
-                    g.DrawLine(HitPen, x, CSng(mpts(CInt(Int(x / 18) - 1)) + (126 - mdEyeLevel)), CSng(x1 + 18), CSng(y1))
-                    ' Each 18-pixel column is 10 yards, so x1 = 90 gives 50.
-                    Me.txtDistance.Text = Str(x1 / 18 * 10)
+                    ' Intersects this arrow segment, from point k-1 at x to point k at x + 18, with the
+                    ' ground line y = 126. x1 comes back in pixels.
+                    IntersectLines(x, mpts(CInt(Int(x / 18) - 1)) + (126 - mdEyeLevel), x + 18, mpts(CInt(Int(x / 18))) + (126 - mdEyeLevel), 0, 126, x + 18, 126, x1, y1)
+                    g.DrawLine(HitPen, x, CSng(mpts(CInt(Int(x / 18) - 1)) + (126 - mdEyeLevel)), CSng(x1), CSng(y1))
+                    ' The plot starts at x = 18 for 0 yards and each 18-pixel column is 10 yards, so
+                    ' x1 = 108 gives 50.
+                    Me.txtDistance.Text = Str((x1 - 18) / 18 * 10)
                 End If
             End If
         Next
@@ -90,7 +92,7 @@ Public Class frmAC
 
     Public Sub myDrawString(ByVal sText As String, ByVal x As Single, ByVal y As Single)
 
-        Dim g As System.Drawing.Graphics = Me.CreateGraphics
+        Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(Me.BackgroundImage)
         Dim sTextLocal As String
         Dim fontLocal As System.Drawing.Font
         Dim brushLocal As System.Drawing.SolidBrush

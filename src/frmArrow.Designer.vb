@@ -20,6 +20,7 @@ Partial Class frmArrow
     Friend WithEvents mnuMain As System.Windows.Forms.MenuItem
     Friend WithEvents mnuCalcArrow As System.Windows.Forms.MenuItem
     Friend WithEvents mnuHelpArrow As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuGraphArrow As System.Windows.Forms.MenuItem
     Private Sub InitializeComponent()
         Me.txtFL = New System.Windows.Forms.TextBox
         Me.txtFH = New System.Windows.Forms.TextBox
@@ -37,6 +38,7 @@ Partial Class frmArrow
         Me.mnuMain = New System.Windows.Forms.MenuItem
         Me.mnuCalcArrow = New System.Windows.Forms.MenuItem
         Me.mnuHelpArrow = New System.Windows.Forms.MenuItem
+        Me.mnuGraphArrow = New System.Windows.Forms.MenuItem
         '
         'txtFL
         '
@@ -114,6 +116,7 @@ Partial Class frmArrow
         '
         Me.mnuArrowMenu.MenuItems.Add(Me.mnuMain)
         Me.mnuArrowMenu.MenuItems.Add(Me.mnuCalcArrow)
+        Me.mnuArrowMenu.MenuItems.Add(Me.mnuGraphArrow)
         Me.mnuArrowMenu.MenuItems.Add(Me.mnuHelpArrow)
         '
         'mnuMain
@@ -123,6 +126,10 @@ Partial Class frmArrow
         'mnuCalcArrow
         '
         Me.mnuCalcArrow.Text = "Calculate"
+        '
+        'mnuGraphArrow
+        '
+        Me.mnuGraphArrow.Text = "Graph"
         '
         'mnuHelpArrow
         '

@@ -249,6 +249,15 @@ Public Class frmArrow
         CalculateArrowTable()
     End Sub
 
+    Private Sub mnuGraphArrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGraphArrow.Click
+        If verifyfields() = False Then Exit Sub
+        Dim frmGraph As New frmAC
+        ' The eye height in inches: mpts holds inches and the graph draws one pixel an inch.
+        frmGraph.mdEyeLevel = 60
+        graphdrop(frmGraph)
+        frmGraph.Show()
+    End Sub
+
     Private Sub mnuMain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMain.Click
         ' Hides rather than closes, so the form and its entered values are kept.
         Me.Hide()

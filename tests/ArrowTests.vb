@@ -35,6 +35,30 @@ Public Class ArrowTests
         Dim shown = MessagesOf(Sub() Arrow("4", "2", "0.3", "30", "300", "400").mnuCalcArrow.PerformClick())
         Assert.Equal({"Fletch Height must be between .1 and 1"}, shown)
         Assert.Same(before, Newest(Of frmAT)())
+        Dim graphBefore As frmAC = Newest(Of frmAC)()
+        Assert.Equal({"Fletch Height must be between .1 and 1"}, MessagesOf(Sub() gfrmArrow.mnuGraphArrow.PerformClick()))
+        Assert.Same(graphBefore, Newest(Of frmAC)())
+    End Sub
+
+    <Theory>
+    <InlineData("1", "0.1", "0.1", "10", "500", "1000", 92.1)>
+    <InlineData("4", "0.5", "0.3", "30", "300", "400", 52.8)>
+    Public Sub GraphShowsWhereTheArrowReachesTheGround(ByVal fletchLength As String, ByVal fletchHeight As String, ByVal diameter As String, ByVal length As String, ByVal speed As String, ByVal weight As String, ByVal distance As Double)
+        Assert.Empty(MessagesOf(Sub() Arrow(fletchLength, fletchHeight, diameter, length, speed, weight).mnuGraphArrow.PerformClick()))
+        Dim graph As frmAC = Newest(Of frmAC)()
+        Assert.Equal(distance, Val(graph.txtDistance.Text), 1)
+        ' The red trajectory passes point 3 (30 yards, plotted at x = 72) of the graph it keeps.
+        Dim image As New Bitmap(graph.BackgroundImage)
+        Assert.Equal(Color.Red.ToArgb(), image.GetPixel(72, CInt(graph.mpts(3) + 126 - 60)).ToArgb())
+        graph.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GraphOfAnArrowAboveTheGroundTo100YardsSaysSoOnce()
+        Dim shown = MessagesOf(Sub() Arrow("1", "0.1", "0.1", "10", "600", "1000").mnuGraphArrow.PerformClick())
+        Assert.Equal({"Arrow does not hit ground within 100 yrds"}, shown)
+        Assert.Equal("> 100 yrds", Newest(Of frmAC)().txtDistance.Text)
+        Newest(Of frmAC)().Close()
     End Sub
 
     <Fact>
