@@ -269,6 +269,11 @@ Public Class frmBul
             MsgBox("Max Range cannot be greater than 1000 yards, please enter new maximum Range")
             Exit Function
         End If
+        ' A sight-in range of 0 would leave slope dividing by zero.
+        If dv <= 0 Then
+            MsgBox("Please enter a sight-in range greater than 0 yards.")
+            Exit Function
+        End If
         ' Order matters. pressure feeds both integrations, maketable resets body1 before any rows
         ' are added, and slope must exist before velocity writes rows through impact.
         v2 = mv

@@ -88,6 +88,13 @@ Public Class frmAC
             End If
         Next
 
+        MyPen.Dispose()
+        HitPen.Dispose()
+        EyePen.Dispose()
+        ArrowPen.Dispose()
+        MyFont.Dispose()
+        g.Dispose()
+
     End Sub
 
     Public Sub myDrawString(ByVal sText As String, ByVal x As Single, ByVal y As Single)

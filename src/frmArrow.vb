@@ -111,7 +111,7 @@ Public Class frmArrow
             ' Both velocity components use the speed V from the previous step; V is recomputed
             ' only after X and Drop have moved.
             Vx = Vx - dt * dragForce * Vx / V / W
-            Vy = Vy - dt * (grav - dragForce * Vy / V / W)
+            Vy = Vy - dt * (grav + dragForce * Vy / V / W)
             X = X + dt * Vx
             ' Drop is in feet and goes negative as Vy falls; it is shown in inches, so the table
             ' holds negative numbers.
@@ -214,7 +214,7 @@ Public Class frmArrow
             t = t + dt
             dragForce = dragConst * V * V
             Vx = Vx - dt * dragForce * Vx / V / W
-            Vy = Vy - dt * (grav - dragForce * Vy / V / W)
+            Vy = Vy - dt * (grav + dragForce * Vy / V / W)
             X = X + dt * Vx
             Drop = Drop + dt * Vy
             V = Math.Sqrt(Vx * Vx + Vy * Vy) 'pythagorow theory

@@ -36,6 +36,8 @@ Public Class frmCalcCoef
         ' Rejected input updates nothing, so the boxes keep the previous coefficient.
         If dia >= 1 Then
             MsgBox("Diameter must be less than 1.", MsgBoxStyle.OKOnly, "Invalid Diameter")
+        ElseIf dia <= 0 Then
+            MsgBox("Diameter must be greater than 0.", MsgBoxStyle.OKOnly, "Invalid Diameter")
         ElseIf grains < 10 Then
             MsgBox("Bullet weight must be greater than 10 grains", MsgBoxStyle.OKOnly, "Invalid Weight")
         Else

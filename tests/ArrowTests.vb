@@ -26,6 +26,8 @@ Public Class ArrowTests
             lastDrop = drop
             lastSpeed = speed
         Next
+        ' Drag slows the fall as well as the flight.
+        Assert.Equal("-217 ", table.txtADrop10.Text)
         table.Close()
     End Sub
 
@@ -42,7 +44,7 @@ Public Class ArrowTests
 
     <Theory>
     <InlineData("1", "0.1", "0.1", "10", "500", "1000", 92.1)>
-    <InlineData("4", "0.5", "0.3", "30", "300", "400", 52.8)>
+    <InlineData("4", "0.5", "0.3", "30", "300", "400", 54.3)>
     Public Sub GraphShowsWhereTheArrowReachesTheGround(ByVal fletchLength As String, ByVal fletchHeight As String, ByVal diameter As String, ByVal length As String, ByVal speed As String, ByVal weight As String, ByVal distance As Double)
         Assert.Empty(MessagesOf(Sub() Arrow(fletchLength, fletchHeight, diameter, length, speed, weight).mnuGraphArrow.PerformClick()))
         Dim graph As frmAC = Newest(Of frmAC)()

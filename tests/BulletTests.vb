@@ -77,6 +77,8 @@ Public Class BulletTests
 
         coef.txtDia.Text = "1"
         Assert.Equal({"Diameter must be less than 1."}, MessagesOf(Sub() coef.btnCalc.PerformClick()))
+        coef.txtDia.Text = ""
+        Assert.Equal({"Diameter must be greater than 0."}, MessagesOf(Sub() coef.btnCalc.PerformClick()))
         coef.txtDia.Text = "0.308"
         coef.txtW.Text = "5"
         Assert.Equal({"Bullet weight must be greater than 10 grains"}, MessagesOf(Sub() coef.btnCalc.PerformClick()))
