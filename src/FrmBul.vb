@@ -9,7 +9,7 @@ Public Class frmBul
     Dim dist3 As Double
     Dim t As Double
     Dim t1 As Double
-    Dim Rate_Renamed As Double
+    Dim Rate As Double
     Dim Rate1 As Double
     Dim Rate2 As Double
     Dim Rate3 As Double
@@ -69,10 +69,10 @@ Public Class frmBul
         ' their targets.
         redo()
     End Sub
-    Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBul_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' Every trajectory lookup uses g, so it must be filled before Calculate runs.
         assignGValues()
-        Rate_Renamed = 32
+        Rate = 32
         Rate2 = 32
         i = 1
         pressure = 1
@@ -143,7 +143,7 @@ Public Class frmBul
         Dim g1, g2 As Double
         Dim incr1, incr2, index As Double
         Dim newdist1 As Double
-        Dim newV As Double
+        Dim lastdist As Double
         Dim lastV As Double
         Dim oldV As Double = mv
 
@@ -165,7 +165,7 @@ Public Class frmBul
 
                 lastV = v2
                 newdist1 = dist1
-                newV = dist
+                lastdist = dist
                 oldV = v2
                 ' Each step is 0.005 s. pressure scales the drag exponent, so a larger value slows
                 ' the bullet faster.
@@ -184,7 +184,7 @@ Public Class frmBul
             End While
             ' Must run before the three lines below, which all depend on the correct value it
             ' sets.
-            dist0 = interpolate(newV, dist, intervals * 3 * i) / 3
+            dist0 = interpolate(lastdist, dist, intervals * 3 * i) / 3
 
             Dim newV1 As Double = round2(0, lastV - (lastV - v2) * correct)
             Dim newdist As Decimal = (newdist1 + (dist1 - newdist1) * correct) * 12
