@@ -62,7 +62,7 @@ Public Class frmBul
         If Len(body1) > 10 Then
 
             newbullet = New frmBT
-            newbullet.txtB.Text = body1.ToString()
+            newbullet.txtB.Text = body1
             newbullet.Show()
         End If
         ' Clears all integration state. Without it, the loops on the next run would start past
@@ -209,8 +209,7 @@ Public Class frmBul
         ' At distance 0 impact equals minus the sight height. At the sight-in range and angle 0 it
         ' comes to zero.
         Dim slope1 As Double = (sights - slope * distance) * -1
-        Dim impact1 As Double = slope1 - Math.Cos(angle / 57.296) * drop
-        impact = impact1
+        impact = slope1 - Math.Cos(angle / 57.296) * drop
     End Function
     Function maketable() As Double
 
@@ -227,7 +226,7 @@ Public Class frmBul
 
         Dim press As Double
         Dim temp1 As Double
-        Dim temp2, temp3, temp4 As Double
+        Dim temp2 As Double
 
         ' 459.4 turns Fahrenheit into absolute degrees. At 59 F and altitude 0 the result is about
         ' 1.001.
@@ -237,9 +236,7 @@ Public Class frmBul
         ' Temperature falls 3.57 degrees per 1000 ft of altitude.
         temp1 = temp - alt * 3.57 / 1000 + 459.4
         temp2 = temp + 459.4
-        temp3 = temp + 459.4
-        temp4 = pressure * (temp1 / temp2)
-        pressure = temp4
+        pressure = pressure * (temp1 / temp2)
 
 
     End Function
@@ -407,7 +404,7 @@ Public Class frmBul
     End Sub
 
     Private Sub mnuHelpBullet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelpBullet.Click
-        Dim bhelp As Object = "Bullet Trajectory  Description" & vbCrLf & "------------------------------" & vbCrLf & vbCrLf & _
+        Dim bhelp As String = "Bullet Trajectory  Description" & vbCrLf & "------------------------------" & vbCrLf & vbCrLf & _
         "Calculates Trajectory of Bullet. Though this program is pretty accurate . This program is for informational use only and may or may not be accurate. No calcuations are guaranteed nor implied." & vbCrLf & vbCrLf & vbCrLf & _
         "Input Descriptions" & vbCrLf & "------------" & vbCrLf & vbCrLf & _
         "Table Range :" & vbCrLf & _

@@ -40,11 +40,7 @@ Public Class frmAC
         Dim MyPen As New System.Drawing.Pen(System.Drawing.Color.Blue)
         Dim HitPen As New System.Drawing.Pen(System.Drawing.Color.Red)
         Dim EyePen As New System.Drawing.Pen(System.Drawing.Color.Brown)
-        Dim ArrowPen As New System.Drawing.Pen(System.Drawing.Color.Green)
         Dim x1, y1 As Double  'holds results from IntersectLines function
-        Dim iptlocal As Integer
-
-        Dim MyFont As New System.Drawing.Font("Arial", 10, FontStyle.Regular)
 
         g.DrawLine(MyPen, 18, 10, 198, 10)
         g.DrawLine(MyPen, 18, 126, 198, 126)
@@ -58,16 +54,15 @@ Public Class frmAC
 
         myDrawString(Str(0), 18, 126)
         For x = 18 To 180 Step 18
-            iptlocal = mpts(CInt(Int(x / 18) - 1))
             myDrawString(Str(Int(x / 18) * 10), x + 18, 126)
         Next
 
         For x = 18 To 180 Step 18
             ' Screen y grows downward, so a value at or under 126 means the arrow is still above
             ' the ground.
-            If mpts(CInt(Int(x / 18))) + (126 - mdEyeLevel) <= 126 Then
+            If mpts(x \ 18) + (126 - mdEyeLevel) <= 126 Then
 
-                g.DrawLine(HitPen, x, CSng(mpts(CInt(Int(x / 18) - 1)) + (126 - mdEyeLevel)), x + 18, CSng(mpts(CInt(Int(x / 18))) + (126 - mdEyeLevel)))
+                g.DrawLine(HitPen, x, CSng(mpts(x \ 18 - 1) + (126 - mdEyeLevel)), x + 18, CSng(mpts(x \ 18) + (126 - mdEyeLevel)))
 
                 If x = 180 Then
                     MsgBox("Arrow does not hit ground within 100 yrds")
@@ -79,8 +74,8 @@ Public Class frmAC
                     mbInterSect = True
                     ' Intersects this arrow segment, from point k-1 at x to point k at x + 18, with the
                     ' ground line y = 126. x1 comes back in pixels.
-                    IntersectLines(x, mpts(CInt(Int(x / 18) - 1)) + (126 - mdEyeLevel), x + 18, mpts(CInt(Int(x / 18))) + (126 - mdEyeLevel), 0, 126, x + 18, 126, x1, y1)
-                    g.DrawLine(HitPen, x, CSng(mpts(CInt(Int(x / 18) - 1)) + (126 - mdEyeLevel)), CSng(x1), CSng(y1))
+                    IntersectLines(x, mpts(x \ 18 - 1) + (126 - mdEyeLevel), x + 18, mpts(x \ 18) + (126 - mdEyeLevel), 0, 126, x + 18, 126, x1, y1)
+                    g.DrawLine(HitPen, x, CSng(mpts(x \ 18 - 1) + (126 - mdEyeLevel)), CSng(x1), CSng(y1))
                     ' The plot starts at x = 18 for 0 yards and each 18-pixel column is 10 yards, so
                     ' x1 = 108 gives 50.
                     Me.txtDistance.Text = Str((x1 - 18) / 18 * 10)
@@ -91,8 +86,6 @@ Public Class frmAC
         MyPen.Dispose()
         HitPen.Dispose()
         EyePen.Dispose()
-        ArrowPen.Dispose()
-        MyFont.Dispose()
         g.Dispose()
 
     End Sub
@@ -100,15 +93,13 @@ Public Class frmAC
     Public Sub myDrawString(ByVal sText As String, ByVal x As Single, ByVal y As Single)
 
         Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(Me.BackgroundImage)
-        Dim sTextLocal As String
         Dim fontLocal As System.Drawing.Font
         Dim brushLocal As System.Drawing.SolidBrush
 
-        sTextLocal = sText
         fontLocal = New System.Drawing.Font("Arial", 8, FontStyle.Regular)
         brushLocal = New System.Drawing.SolidBrush(Color.Black)
 
-        g.DrawString(sTextLocal, fontLocal, brushLocal, x, y)
+        g.DrawString(sText, fontLocal, brushLocal, x, y)
 
         fontLocal.Dispose()
         brushLocal.Dispose()

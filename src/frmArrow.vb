@@ -201,7 +201,7 @@ Public Class frmArrow
         Vy = 0
         X = 0
         Dim Drop As Double = 0
-        frmRes.mpts(0) = CInt(Drop)
+        frmRes.mpts(0) = Drop
         numFletch = 1
         diamSq = diam * diam
         fletchArea = 3 * fletchLen * fletchHt * numFletch
@@ -219,25 +219,25 @@ Public Class frmArrow
             Drop = Drop + dt * Vy
             V = Math.Sqrt(Vx * Vx + Vy * Vy) 'pythagorow theory
             If X < 30 Then
-                frmRes.mpts(1) = CInt(System.Math.Abs(Math.Round(Drop * 12)))
+                frmRes.mpts(1) = Math.Abs(Math.Round(Drop * 12))
             ElseIf X < 60 Then
-                frmRes.mpts(2) = CInt(System.Math.Abs(Math.Round(Drop * 12)))
+                frmRes.mpts(2) = Math.Abs(Math.Round(Drop * 12))
             ElseIf X < 90 Then
-                frmRes.mpts(3) = CInt(System.Math.Abs(Math.Round(Drop * 12)))
+                frmRes.mpts(3) = Math.Abs(Math.Round(Drop * 12))
             ElseIf X < 120 Then
-                frmRes.mpts(4) = CInt(System.Math.Abs(Math.Round(Drop * 12)))
+                frmRes.mpts(4) = Math.Abs(Math.Round(Drop * 12))
             ElseIf X < 150 Then
-                frmRes.mpts(5) = CInt(System.Math.Abs(Math.Round(Drop * 12)))
+                frmRes.mpts(5) = Math.Abs(Math.Round(Drop * 12))
             ElseIf X < 180 Then
-                frmRes.mpts(6) = CInt(System.Math.Abs(Math.Round(Drop * 12)))
+                frmRes.mpts(6) = Math.Abs(Math.Round(Drop * 12))
             ElseIf X < 210 Then
-                frmRes.mpts(7) = CInt(System.Math.Abs(Math.Round(Drop * 12)))
+                frmRes.mpts(7) = Math.Abs(Math.Round(Drop * 12))
             ElseIf X < 240 Then
-                frmRes.mpts(8) = CInt(System.Math.Abs(Math.Round(Drop * 12)))
+                frmRes.mpts(8) = Math.Abs(Math.Round(Drop * 12))
             ElseIf X < 270 Then
-                frmRes.mpts(9) = CInt(System.Math.Abs(Math.Round(Drop * 12)))
+                frmRes.mpts(9) = Math.Abs(Math.Round(Drop * 12))
             ElseIf X < 300 Then
-                frmRes.mpts(10) = CInt(System.Math.Abs(Math.Round(Drop * 12)))
+                frmRes.mpts(10) = Math.Abs(Math.Round(Drop * 12))
             End If
         Loop
         frmRes.Refresh()
