@@ -61,7 +61,7 @@ Public Class frmArrow
         Dim dt
         Dim fletchHt, k1, k2, k3, shaftLen, fletchLen, W As Double
         'unit definitions and conversions
-        Dim pi As Double = 3.141592653589793
+        Dim pi As Double = Math.PI
         grav = 32.22
         'calculations based on a GNUPLOT file of airfoil aerodynamics
         rho = 0.00233 'Mass Density of Air
@@ -74,7 +74,7 @@ Public Class frmArrow
         ' Grains to pounds (7000 per pound), then divided by g to get slugs, so 0.5*W*V*V comes
         ' out in ft-lb. Example: 400 grains is 0.0571 lb or 0.00177 slug, and at 300 fps that is
         ' about 80 ft-lb.
-        W = Val(txtAW.Text) / 7000 / 32.22
+        W = Val(txtAW.Text) / 7000 / grav
         weightLbs = Val(txtAW.Text) / 7000
         shaftLen = Val(txtSL.Text)
         radius = Val(txtSD.Text) / 2
@@ -178,7 +178,7 @@ Public Class frmArrow
         Dim dt
         Dim fletchHt, k1, k2, k3, shaftLen, fletchLen, W As Double
         'unit definitions and conversions
-        Dim pi As Double = 3.141592653589793
+        Dim pi As Double = Math.PI
         grav = 32.22
         'calculations based on a GNUPLOT file of airfoil aerodynamics
         rho = 0.00233 'Mass Density of Air
@@ -188,7 +188,7 @@ Public Class frmArrow
         Dim V0, Vx, Vy, weightLbs, X As Double
         Dim maxRange As Double = 300
         V0 = Val(txtAS.Text)
-        W = Val(txtAW.Text) / 7000 / 32.22
+        W = Val(txtAW.Text) / 7000 / grav
         weightLbs = Val(txtAW.Text) / 7000
         shaftLen = Val(txtSL.Text)
         radius = Val(txtSD.Text) / 2
